@@ -364,13 +364,15 @@ Public Class Form1
 
         lblDimension.Text = sDimension
         lblIndex.Text = sIndex
-        lblZoom.Text = "??%"
+        lblZoom.Text = (iZoom * 100).ToString("F0") + "%"
         lblFileSize.Text = sFileSize
     End Sub
 
     Private Function myAskSaveChanges() As DialogResult
         If Viewer.HasPicture Then
             Dim sMessage As String = "Do you want to save changes to "
+            If Viewer.Picture.Exist Then sMessage += Viewer.Picture.FileInfo.Name Else sMessage += "this picture"
+            sMessage += "?"
             Return MessageBox.Show(sMessage, "Save", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
         End If
         ' Without a picture the result is None, which callers treat like No, so navigation
@@ -590,8 +592,8 @@ Public Class Form1
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub ZoomInToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZoomInToolStripMenuItem.Click
-        ' The zoom factor only feeds the percentage in the title text. Each step multiplies by
-        ' 1.1, so two steps from 100% show 121%.
+        ' The zoom factor feeds the percentage in the title and the status bar. Each step
+        ' multiplies by 1.1, so two steps from 100% show 121%.
         iZoom = iZoom * iZoomDelta
         myUpdateImageInfoLabel()
     End Sub

@@ -13,10 +13,10 @@ Public Class myImageActions
         Dim B As New System.Drawing.Bitmap(I.Height, I.Width)
         Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(B)
         G.PixelOffsetMode = System.Drawing.Drawing2D.PixelOffsetMode.Half
-        ' The rotation applies first, then the shift. (x, y) maps to (Height - y, x), so the old
-        ' top edge lands on the right.
-        G.TranslateTransform(I.Height, 0)
-        G.RotateTransform(90)
+        ' GDI+'s y axis points down, so -90 turns counter-clockwise. The rotation applies first,
+        ' then the shift. (x, y) maps to (y, Width - x), so the old top edge lands on the left.
+        G.TranslateTransform(0, I.Width)
+        G.RotateTransform(-90)
         G.DrawImage(I, 0, 0)
         picture.SetImage(B)
     End Sub
@@ -29,9 +29,10 @@ Public Class myImageActions
         Dim B As New System.Drawing.Bitmap(I.Height, I.Width)
         Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(B)
         G.PixelOffsetMode = System.Drawing.Drawing2D.PixelOffsetMode.Half
-        ' Here (x, y) maps to (y, Width - x), so the old top edge lands on the left.
-        G.TranslateTransform(0, I.Width)
-        G.RotateTransform(-90)
+        ' Here 90 turns clockwise: (x, y) maps to (Height - y, x), so the old top edge lands on
+        ' the right.
+        G.TranslateTransform(I.Height, 0)
+        G.RotateTransform(90)
         G.DrawImage(I, 0, 0)
         picture.SetImage(B)
     End Sub
@@ -81,11 +82,10 @@ Public Class myImageActions
     End Sub
 
     ''' <summary>
-    ''' Returns the number of distinct RGB values plus one, since the count starts at 1. Alpha is
-    ''' ignored.
+    ''' Returns the number of distinct RGB values. Alpha is ignored.
     ''' </summary>
     Public Shared Function GetImageColors(ByVal image As Bitmap) As Integer
-        Dim ColorsCount As Integer = 1, I As Integer, J As Integer
+        Dim ColorsCount As Integer = 0, I As Integer, J As Integer
         ' There are 2^24 + 1 slots, one per 24-bit colour, taking about 64 MB per call.
         Dim ColorsTable((2 ^ 24)) As Integer
         Dim Area As New Rectangle(New Point(0, 0), image.Size)

@@ -33,10 +33,10 @@ Public Class myImageHelpers
                     prevX = current
 
                     If actualCount = MaxCount * R Then
-                        G.FillRectangle(Brushes.Red, prevX, s.Height - actualCount, prevX + InWidth, s.Height)
+                        G.FillRectangle(Brushes.Red, prevX, s.Height - actualCount, InWidth, s.Height)
                     End If
 
-                    G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, prevX + InWidth, s.Height)
+                    G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, InWidth, s.Height)
                     current += Width
                 Next
                 current = 0
@@ -46,10 +46,10 @@ Public Class myImageHelpers
 
 
                     If actualCount = MaxCount * R Then
-                        G.FillRectangle(Brushes.Red, prevX, s.Height - actualCount, prevX + InWidth, s.Height)
+                        G.FillRectangle(Brushes.Red, prevX, s.Height - actualCount, InWidth, s.Height)
                     End If
 
-                    G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, prevX + InWidth, s.Height)
+                    G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, InWidth, s.Height)
                     current += Width
                 Next
 
