@@ -146,6 +146,8 @@ Partial Class Form1
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.TimerPasteTest = New System.Windows.Forms.Timer(Me.components)
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
         Me.StatusStrip1.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
@@ -969,5 +971,7 @@ Partial Class Form1
     Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FillCropToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TimerPasteTest As System.Windows.Forms.Timer
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
 
 End Class

@@ -428,11 +428,26 @@ Public Class Form1
         End If
     End Sub
     Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
-
+        SaveAsToolStripMenuItem.PerformClick()
     End Sub
     Private Sub SaveAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
-
+        If Not Viewer.HasPicture Then Exit Sub
+        SaveFileDialog1.Filter = _imgView.Filters
         If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            Dim sFileName As String = SaveFileDialog1.FileName
+            ' The extension names the format, and PNG serves the others.
+            Dim format As ImageFormat = ImageFormat.Png
+            Select Case System.IO.Path.GetExtension(sFileName).ToLower
+                Case ".jpg", ".jpeg"
+                    format = ImageFormat.Jpeg
+                Case ".bmp"
+                    format = ImageFormat.Bmp
+            End Select
+            ' A copy is saved, so the file behind the current picture can be overwritten.
+            Using bmp As New Bitmap(Viewer.Picture.Image)
+                bmp.Save(sFileName, format)
+            End Using
+            Viewer.LoadPicture(sFileName)
         End If
     End Sub
 
@@ -442,7 +457,22 @@ Public Class Form1
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
+        If Not Viewer.HasPicture Then Exit Sub
+        PrintDialog1.Document = PrintDocument1
+        If PrintDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            PrintDocument1.Print()
+        End If
+    End Sub
 
+    ''' <summary>
+    ''' The picture is scaled to fit the page's margins, keeps its aspect ratio and is centred.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim img As Image = Viewer.Picture.Image
+        Dim area As Rectangle = e.MarginBounds
+        Dim scale As Double = Math.Min(area.Width / img.Width, area.Height / img.Height)
+        Dim dst As New Size(img.Width * scale, img.Height * scale)
+        e.Graphics.DrawImage(img, area.X + (area.Width - dst.Width) \ 2, area.Y + (area.Height - dst.Height) \ 2, dst.Width, dst.Height)
     End Sub
     Private Sub ScanToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ScanToolStripMenuItem.Click
 
@@ -507,10 +537,13 @@ Public Class Form1
         End If
     End Sub
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
-
+        If Viewer.HasPicture Then My.Computer.Clipboard.SetImage(Viewer.Picture.Image)
     End Sub
     Private Sub CutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem.Click
-
+        If Viewer.HasPicture Then
+            CopyToolStripMenuItem.PerformClick()
+            CloseImageToolStripMenuItem.PerformClick()
+        End If
     End Sub
     Private Sub SelectAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SelectAllToolStripMenuItem.Click
 
@@ -652,6 +685,17 @@ Public Class Form1
     ' -------------------------------------------------------------
     '  Slideshow
     ' -------------------------------------------------------------
+    ''' <summary>
+    ''' Play and Pause only start or stop the slideshow, through its toggle.
+    ''' </summary>
+    Private Sub PlayToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PlayToolStripMenuItem.Click
+        If Not Timer1.Enabled Then PlaySlideShowToolStripMenuItem.PerformClick()
+    End Sub
+
+    Private Sub PauseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PauseToolStripMenuItem.Click
+        If Timer1.Enabled Then PlaySlideShowToolStripMenuItem.PerformClick()
+    End Sub
+
     Private Sub PlaySlideShowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PlaySlideShowToolStripMenuItem.Click
         Dim bEnable As Boolean = Not Timer1.Enabled
         Timer1.Enabled = bEnable
