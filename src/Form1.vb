@@ -810,7 +810,7 @@ Public Class Form1
     End Sub
 
     Private Sub EnglishToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnglishToolStripMenuItem.Click
-        myChangeLanguage("en-EN")
+        myChangeLanguage("en")
     End Sub
 
     Private Sub PortuguêsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PortuguêsToolStripMenuItem.Click
@@ -851,6 +851,21 @@ Public Class Form1
             Dim frm As Form1 = TryCast(obj2, Form1)
 
             obj2 = DirectCast(rm.GetObject(c.Name), Form)
+            resources.ApplyResources(c, c.Name, culture)
+            If TypeOf c Is ToolStrip Then myApplyItemResources(resources, DirectCast(c, ToolStrip).Items, culture)
+        Next
+        ' The resources bring back Undo's first state, so it follows the history again.
+        myHistoryChanged()
+    End Sub
+
+    ''' <summary>
+    ''' Tool strip items are not controls, so the menu, its drop-downs, the toolbar and the status
+    ''' bar take their texts item by item.
+    ''' </summary>
+    Private Sub myApplyItemResources(resources As System.ComponentModel.ComponentResourceManager, items As ToolStripItemCollection, culture As System.Globalization.CultureInfo)
+        For Each item As ToolStripItem In items
+            resources.ApplyResources(item, item.Name, culture)
+            If TypeOf item Is ToolStripDropDownItem Then myApplyItemResources(resources, DirectCast(item, ToolStripDropDownItem).DropDownItems, culture)
         Next
     End Sub
 
