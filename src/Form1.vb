@@ -113,8 +113,9 @@ Public Class Form1
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub myResizeWindow()
-        ' Maximized or minimized windows are left alone, so a new image does not undo fullscreen.
-        If (Me.WindowState <> FormWindowState.Normal) Then Exit Sub
+        ' Maximized or minimized windows are left alone, and so is fullscreen (no border), so a
+        ' new image does not undo it.
+        If (Me.WindowState <> FormWindowState.Normal) Or Me.FormBorderStyle = FormBorderStyle.None Then Exit Sub
 
         If Viewer.HasPicture Then
             Dim mypict As myImage = Viewer.Picture
@@ -729,7 +730,7 @@ Public Class Form1
 
     Private Sub MinimizeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MinimizeToolStripMenuItem.Click
         ' Only a normal window is minimized, so M does nothing in fullscreen.
-        If Me.WindowState = FormWindowState.Normal Then Me.WindowState = FormWindowState.Minimized
+        If Me.WindowState = FormWindowState.Normal And Me.FormBorderStyle <> FormBorderStyle.None Then Me.WindowState = FormWindowState.Minimized
     End Sub
     Private Sub AlwaysTopToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AlwaysTopToolStripMenuItem.Click
         ' The check mark and TopMost are set from the same value so they stay in step.
@@ -936,11 +937,11 @@ Public Class Form1
                     ' resize window to image
                     myResizeWindow()
 
-                ' When the window is maximized, Escape goes through the fullscreen toggle. In a
-                ' normal window it closes the form.
+                ' When the window is maximized or fullscreen (no border), Escape goes through the
+                ' fullscreen toggle. In a normal window it closes the form.
                 Case Keys.Escape
                     ' fullscreen mode on/off
-                    If Me.WindowState = FormWindowState.Maximized Then
+                    If Me.WindowState = FormWindowState.Maximized Or Me.FormBorderStyle = FormBorderStyle.None Then
                         Me.FullscreenToolStripMenuItem.PerformClick()
                     Else
                         'close window
