@@ -60,6 +60,49 @@ Friend Module Pictures
         Return Sub(f) Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = text).PerformClick()
     End Function
 
+    ''' <summary>
+    ''' Answers a file dialog with the file's full path.
+    ''' </summary>
+    Function Choose(file As String) As Action(Of Form)
+        Return Sub(f)
+                   Find(Of ComboBox)(f, Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   f.AcceptButton.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' The text of a message box (Mono's message box form keeps it in msgbox_text).
+    ''' </summary>
+    Function MessageText(box As Form) As String
+        Return CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+    End Function
+
+    ''' <summary>
+    ''' Raises a key press as the window gets it.
+    ''' </summary>
+    Sub Press(target As Control, key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>
+    ''' One tick of a timer, as its interval gives it.
+    ''' </summary>
+    Sub Tick(t As Timer)
+        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Lets the window system answer (a window manager maximises and minimises) until done holds.
+    ''' </summary>
+    Function Within(done As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 60
+            Application.DoEvents()
+            If done() Then Return True
+            Threading.Thread.Sleep(50)
+        Next
+        Return done()
+    End Function
+
     Function Find(Of T As Control)(parent As Control, fits As Func(Of T, Boolean)) As T
         For Each c As Control In parent.Controls
             Dim hit As T = TryCast(c, T)
