@@ -113,9 +113,8 @@ Public Class Form1
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub myResizeWindow()
-        ' Maximized or minimized windows are left alone, and so is fullscreen (no border), so a
-        ' new image does not undo it.
-        If (Me.WindowState <> FormWindowState.Normal) Or Me.FormBorderStyle = FormBorderStyle.None Then Exit Sub
+        ' Maximized or minimized windows are left alone, so a new image does not undo fullscreen.
+        If (Me.WindowState <> FormWindowState.Normal) Then Exit Sub
 
         If Viewer.HasPicture Then
             Dim mypict As myImage = Viewer.Picture

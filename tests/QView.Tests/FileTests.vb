@@ -109,8 +109,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub PrintFitsThePictureToThePageMargins()
-        Dim folder As String = Nothing
-        Using f As Form1 = Edited(folder)
+        Using f As Form1 = Pictures.Open(Pictures.Save(Pictures.NewFolder(), "tall.png", 20, 60, Color.Red))
             Dim preview As New Printing.PreviewPrintController
             Answering(Sub() f.tsbPrint.PerformClick(),
                       Sub(d)
@@ -118,17 +117,18 @@ Public Class FileTests
                           Click("OK")(d)
                       End Sub)
             Dim page As Bitmap = DirectCast(preview.GetPreviewPageInfo()(0).Image, Bitmap)
-            ' The 30 x 20 picture spans the width between the margins, keeps its shape and is
-            ' centred between the top and bottom margins.
+            ' The 20 x 60 picture spans the height between the margins, keeps its shape and is
+            ' centred between the left and right margins.
             Dim m As Printing.Margins = f.PrintDocument1.DefaultPageSettings.Margins
-            Dim width As Integer = page.Width - m.Left - m.Right
-            Dim height As Integer = width * 20 \ 30
-            Dim top As Integer = m.Top + (page.Height - m.Top - m.Bottom - height) \ 2
-            Assert.Equal(Color.Red.ToArgb, page.GetPixel(m.Left + 12, top + 12).ToArgb)
-            Assert.Equal(Color.White.ToArgb, page.GetPixel(m.Left - 12, top + 12).ToArgb)
-            Assert.Equal(Color.White.ToArgb, page.GetPixel(page.Width \ 2, top - 12).ToArgb)
-            Assert.Equal(Color.Red.ToArgb, page.GetPixel(page.Width - m.Right - 12, top + height - 12).ToArgb)
-            Assert.Equal(Color.White.ToArgb, page.GetPixel(page.Width \ 2, top + height + 12).ToArgb)
+            Dim height As Integer = page.Height - m.Top - m.Bottom
+            Dim width As Integer = height * 20 \ 60
+            Dim left As Integer = m.Left + (page.Width - m.Left - m.Right - width) \ 2
+            Dim middle As Integer = page.Height \ 2
+            Assert.Equal(Color.Red.ToArgb, page.GetPixel(left + 12, m.Top + 12).ToArgb)
+            Assert.Equal(Color.Red.ToArgb, page.GetPixel(left + width - 12, m.Top + height - 12).ToArgb)
+            Assert.Equal(Color.White.ToArgb, page.GetPixel(left + width \ 2, m.Top - 12).ToArgb)
+            Assert.Equal(Color.White.ToArgb, page.GetPixel(left - 12, middle).ToArgb)
+            Assert.Equal(Color.White.ToArgb, page.GetPixel(left + width + 12, middle).ToArgb)
         End Using
     End Sub
 
