@@ -23,6 +23,7 @@ Partial Class frmHistogram
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.btnOK = New System.Windows.Forms.Button()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -34,10 +35,22 @@ Partial Class frmHistogram
         Me.PictureBox1.Size = New System.Drawing.Size(512, 200)
         Me.PictureBox1.TabStop = False
         '
+        'btnOK
+        '
+        Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnOK.Location = New System.Drawing.Point(449, 224)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(75, 23)
+        Me.btnOK.TabIndex = 0
+        Me.btnOK.Text = "&Ok"
+        '
         'frmHistogram
         '
-        Me.ClientSize = New System.Drawing.Size(536, 224)
+        Me.AcceptButton = Me.btnOK
+        Me.CancelButton = Me.btnOK
+        Me.ClientSize = New System.Drawing.Size(536, 259)
         Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.btnOK)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -50,4 +63,5 @@ Partial Class frmHistogram
 
     End Sub
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnOK As System.Windows.Forms.Button
 End Class

@@ -28,7 +28,7 @@ Public Class FormsTests
         Answering(Sub() f.ShowHistogramToolStripMenuItem.PerformClick(),
                   Sub(d)
                       shown = DirectCast(DirectCast(d, frmHistogram).PictureBox1.Image, Bitmap)
-                      d.Close()
+                      DirectCast(d, frmHistogram).btnOK.PerformClick()
                   End Sub)
         f.Close()
         ' Grey 100 has lightness 105, the bar at x = 105 * 512 / 257.
