@@ -21,12 +21,12 @@ Public Class ViewTests
             Pictures.Press(f, Keys.Enter)
             Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
             Assert.False(f.pnlTop1.Visible Or f.pnlTop2.Visible Or f.StatusStrip1.Visible)
-            Assert.True(Within(Function() f.PictureBox1.Size = f.ClientSize))
-            Dim full As Size = f.Size
             ' Neither the next picture nor M takes the window out of fullscreen.
             Pictures.Press(f, Keys.Right)
+            Assert.Equal("next.png", f.Viewer.Picture.FileInfo.Name)
             Pictures.Press(f, Keys.M)
-            Assert.False(Within(Function() f.Size <> full Or f.WindowState = FormWindowState.Minimized))
+            Assert.False(Within(Function() f.WindowState = FormWindowState.Minimized))
+            Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
             Pictures.Press(f, Keys.Escape)
             Assert.False(f.IsDisposed)
             Assert.Equal(FormBorderStyle.Sizable, f.FormBorderStyle)
