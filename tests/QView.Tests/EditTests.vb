@@ -9,12 +9,13 @@ Public Class EditTests
     ''' A white picture with one red pixel at its top-left.
     ''' </summary>
     Private Shared Function Marked(width As Integer, height As Integer) As String
-        Dim file As String = Pictures.Save(Pictures.NewFolder(), "marked.png", width, height, Color.White)
-        Using bmp As New Bitmap(file)
-            Dim copy As New Bitmap(bmp)
-            copy.SetPixel(0, 0, Color.Red)
-            bmp.Dispose()
-            copy.Save(file, Imaging.ImageFormat.Png)
+        Dim file As String = Path.Combine(Pictures.NewFolder(), "marked.png")
+        Using bmp As New Bitmap(width, height)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+            End Using
+            bmp.SetPixel(0, 0, Color.Red)
+            bmp.Save(file, Imaging.ImageFormat.Png)
         End Using
         Return file
     End Function
