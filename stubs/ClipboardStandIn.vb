@@ -1,6 +1,10 @@
-' Stand-in for the image members of My.Computer.Clipboard. Under Mono the X11 clipboard drops
-' images: after Clipboard.SetImage, GetImage gives Nothing. The picture goes on the clipboard as
-' PNG bytes under a format of its own, and the file-drop members go to the real clipboard.
+' Stand-in for the image and file-drop members of My.Computer.Clipboard. Under Mono the X11
+' clipboard drops images: after Clipboard.SetImage, GetImage gives Nothing. The picture goes on the
+' clipboard as PNG bytes under a format of its own. When another program holds the clipboard,
+' Mono's ContainsFileDropList answers True even for plain text while GetFileDropList gives Nothing;
+' a file list copied there comes through as text, one URI a line (text/uri-list). So the file list
+' is the real clipboard's own where the program set one, else the local paths of the file:// lines
+' of the clipboard's text.
 
 Namespace My
 
@@ -37,11 +41,17 @@ Namespace My
         End Function
 
         Public Function ContainsFileDropList() As Boolean
-            Return Windows.Forms.Clipboard.ContainsFileDropList
+            Return GetFileDropList.Count > 0
         End Function
 
         Public Function GetFileDropList() As System.Collections.Specialized.StringCollection
-            Return Windows.Forms.Clipboard.GetFileDropList
+            Dim list As System.Collections.Specialized.StringCollection = Windows.Forms.Clipboard.GetFileDropList
+            If list IsNot Nothing AndAlso list.Count > 0 Then Return list
+            list = New System.Collections.Specialized.StringCollection
+            For Each line As String In (Windows.Forms.Clipboard.GetText & "").Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                If line.StartsWith("file://") Then list.Add(New Uri(line).LocalPath)
+            Next
+            Return list
         End Function
     End Class
 End Namespace

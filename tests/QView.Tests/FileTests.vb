@@ -104,6 +104,13 @@ Public Class FileTests
             Assert.True(f.PasteToolStripMenuItem.Enabled)
             f.PasteToolStripMenuItem.PerformClick()
             Assert.Equal("first.PNG", f.Viewer.Picture.FileInfo.Name)
+            ' A list that another program copied comes as text, one file:// URI a line.
+            File.WriteAllText(Path.Combine(folder, "notes.txt"), "no picture")
+            Clipboard.SetText("file://" & Path.Combine(folder, "notes.txt") & vbCrLf & "file://" & Path.Combine(folder, "second.png") & vbCrLf)
+            Pictures.Tick(f.TimerPasteTest)
+            Assert.True(f.PasteToolStripMenuItem.Enabled)
+            f.PasteToolStripMenuItem.PerformClick()
+            Assert.Equal("second.png", f.Viewer.Picture.FileInfo.Name)
         End Using
     End Sub
 
