@@ -351,8 +351,8 @@ Public Class Form1
                 sFileSize = pic.Info.FileSizeText
             End If
             ' Dimensions are filled in even for a picture with no file, such as one pasted from
-            ' the clipboard.
-            sDimension = pic.Image.Width.ToString + " x " + pic.Image.Height.ToString
+            ' the clipboard, but not for a file that could not be read, which has no image.
+            If Not pic.Image Is Nothing Then sDimension = pic.Image.Width.ToString + " x " + pic.Image.Height.ToString
 
             Me.Text = sFileName + " - " + sProgramName + sChange
         Else

@@ -53,6 +53,21 @@ Public Class BrowseTests
     End Sub
 
     <Fact>
+    Public Sub AFileThatCannotBeReadShowsAsAnEmptyFrameAndSteppingGoesOn()
+        Dim dir As String = Pictures.NewFolder()
+        Pictures.Save(dir, "b.bmp", 30, 20, Color.Green)
+        File.WriteAllBytes(Path.Combine(dir, "z.png"), New Byte(199) {})
+        Using f As Form1 = Pictures.Open(Pictures.Save(dir, "a.jpg", 30, 20, Color.Blue))
+            f.NextFileToolStripMenuItem.PerformClick()
+            Assert.StartsWith("[2/3] z.png", f.Text)
+            Assert.Equal("", f.lblDimension.Text)
+            Assert.NotEqual(Color.Blue.ToArgb, DirectCast(f.PictureBox1.Image, Bitmap).GetPixel(15, 10).ToArgb)
+            f.NextFileToolStripMenuItem.PerformClick()
+            Assert.Equal("b.bmp", f.Viewer.Picture.FileInfo.Name)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListingKeepsKnownExtensionsInTheirOrder()
         Dim dir As New myDirectory
         dir.Info = New DirectoryInfo(Folder())
