@@ -992,6 +992,15 @@ Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Mono hands a plain letter to the menu bar's mnemonics, where Windows does so only with Alt,
+    ''' so H and V would also drop down the Help and View menus and take the next keys. The menus
+    ''' get their mnemonics only while Alt is held.
+    ''' </summary>
+    Protected Overrides Function ProcessMnemonic(charCode As Char) As Boolean
+        Return (Control.ModifierKeys And Keys.Alt) = Keys.Alt AndAlso MyBase.ProcessMnemonic(charCode)
+    End Function
+
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LabelGreen.Text = ""
         Dim sOpenFile As String = ""

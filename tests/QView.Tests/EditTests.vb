@@ -28,6 +28,9 @@ Public Class EditTests
     Public Sub AnEditIsANewUnsavedStep()
         Using f As Form1 = Pictures.Open(Marked(4, 2))
             Pictures.Press(f, Keys.H)
+            ' Its character follows, and drops down no menu (Help's mnemonic is H).
+            Assert.False(f.PreProcessMessage(Message.Create(f.Handle, &H102, New IntPtr(AscW("h"c)), IntPtr.Zero)))
+            Assert.False(f.HelpToolStripMenuItem.DropDown.Visible)
             Assert.True(Red(f.Viewer.Picture.Image, 3, 0))
             Assert.Equal(1, f.Viewer.Picture.GetHistory)
             Assert.StartsWith("[1/1] *marked.png", f.Text)
