@@ -58,7 +58,7 @@ Public Class myImage
 
     Public Function GoBack() As Boolean
         If GetHistory() > 0 Then
-            _img.Pop()
+            _img.Pop().Dispose()
             RaiseEvent Refresh(Me, EventArgs.Empty)
             Return True
         End If

@@ -17,7 +17,8 @@ Public Class myImageActions
         ' then the shift. (x, y) maps to (y, Width - x), so the old top edge lands on the left.
         G.TranslateTransform(0, I.Width)
         G.RotateTransform(-90)
-        G.DrawImage(I, 0, 0)
+        G.DrawImage(I, 0, 0, I.Width, I.Height)
+        G.Dispose()
         picture.SetImage(B)
     End Sub
 
@@ -33,7 +34,8 @@ Public Class myImageActions
         ' the right.
         G.TranslateTransform(I.Height, 0)
         G.RotateTransform(90)
-        G.DrawImage(I, 0, 0)
+        G.DrawImage(I, 0, 0, I.Width, I.Height)
+        G.Dispose()
         picture.SetImage(B)
     End Sub
 
@@ -49,6 +51,7 @@ Public Class myImageActions
         G.TranslateTransform(I.Width, 0)
         G.ScaleTransform(-1.0F, 1.0F)
         G.DrawImage(I, 0, 0, I.Width, I.Height)
+        G.Dispose()
         picture.SetImage(B)
     End Sub
 
@@ -62,7 +65,8 @@ Public Class myImageActions
         G.PixelOffsetMode = System.Drawing.Drawing2D.PixelOffsetMode.Half
         G.TranslateTransform(0, I.Height)
         G.ScaleTransform(1.0F, -1.0F)
-        G.DrawImage(I, 0, 0)
+        G.DrawImage(I, 0, 0, I.Width, I.Height)
+        G.Dispose()
         picture.SetImage(B)
     End Sub
 
@@ -78,6 +82,7 @@ Public Class myImageActions
         G.PixelOffsetMode = System.Drawing.Drawing2D.PixelOffsetMode.Half
         G.DrawImage(I, 0, 0, new_size.Width, new_size.Height)
         G.Flush()
+        G.Dispose()
         picture.SetImage(B)
     End Sub
 

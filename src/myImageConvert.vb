@@ -14,6 +14,7 @@ Public Class myImageConvert
         Gfx.PixelOffsetMode = System.Drawing.Drawing2D.PixelOffsetMode.Half
         Gfx.DrawImage(I, 0, 0, I.Width, I.Height)
         Gfx.Flush()
+        Gfx.Dispose()
 
         Dim Row As Integer, Col As Integer, Area As New Rectangle(New Point(0, 0), I.Size)
         Dim imgDATA As Imaging.BitmapData = tmp.LockBits(Area, Imaging.ImageLockMode.[ReadWrite], Imaging.PixelFormat.Format32bppArgb)
@@ -58,6 +59,7 @@ Public Class myImageConvert
         Gfx.PixelOffsetMode = System.Drawing.Drawing2D.PixelOffsetMode.Half
         Gfx.DrawImage(I, 0, 0, I.Width, I.Height)
         Gfx.Flush()
+        Gfx.Dispose()
 
         Dim Row As Integer, Col As Integer, Area As New Rectangle(New Point(0, 0), I.Size)
         Dim imgDATA As Imaging.BitmapData = tmp.LockBits(Area, Imaging.ImageLockMode.[ReadWrite], Imaging.PixelFormat.Format32bppArgb)

@@ -1,8 +1,8 @@
 Public Class myImageHelpers
 
     ''' <summary>
-    ''' Draws bars scaled so that the largest count fills s.Height. A non-positive size returns a
-    ''' 1x1 bitmap, and a Nothing or empty histogram returns a blank bitmap of size s.
+    ''' Draws bars scaled so that the largest count fills s.Height, in red. A non-positive size
+    ''' returns a 1x1 bitmap, and a Nothing, empty or all-zero histogram a blank bitmap of size s.
     ''' </summary>
     Public Shared Function Histogram2Image(ByVal histogram As Integer(), ByVal s As Size) As System.Drawing.Bitmap
         Dim out As New Bitmap(1, 1)
@@ -24,7 +24,7 @@ Public Class myImageHelpers
                 Dim InWidth As Integer = CInt(Width)
                 Dim current As Double = 0
                 Dim prevX As Single = 0
-                Dim R As Single = s.Height / MaxCount
+                Dim R As Single = s.Height / Math.Max(MaxCount, 1)
                 Dim L As Single = Width * histogram.Length
                 For H As Integer = 0 To histogram.Length - 1
                     ' Bars grow upward from the bottom edge, so each top is s.Height minus the
@@ -34,9 +34,9 @@ Public Class myImageHelpers
 
                     If actualCount = MaxCount * R Then
                         G.FillRectangle(Brushes.Red, prevX, s.Height - actualCount, InWidth, s.Height)
+                    Else
+                        G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, InWidth, s.Height)
                     End If
-
-                    G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, InWidth, s.Height)
                     current += Width
                 Next
                 current = 0
@@ -47,12 +47,12 @@ Public Class myImageHelpers
 
                     If actualCount = MaxCount * R Then
                         G.FillRectangle(Brushes.Red, prevX, s.Height - actualCount, InWidth, s.Height)
+                    Else
+                        G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, InWidth, s.Height)
                     End If
-
-                    G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, InWidth, s.Height)
                     current += Width
                 Next
-
+                G.Dispose()
             End If
         End If
         Return out

@@ -104,7 +104,7 @@ Public Class myImageViewer
             Dim p As New ProcessStartInfo(app, args)
             ' A failed launch is ignored, and OpenApp reports nothing to the caller.
             Try
-                Process.Start(p)
+                Process.Start(p)?.Dispose()
             Catch ex As Exception
             End Try
         End If

@@ -109,9 +109,9 @@ Public Class EditTests
         histogram(105) = 7
         histogram(10) = 1
         Dim img As Bitmap = myImageHelpers.Histogram2Image(histogram, New Size(514, 100))
-        ' 514 pixels over 257 levels: level 105 is x = 210 and 211, full height.
-        Assert.Equal(Color.Black.ToArgb, img.GetPixel(210, 0).ToArgb)
-        Assert.Equal(Color.Black.ToArgb, img.GetPixel(211, 99).ToArgb)
+        ' 514 pixels over 257 levels: level 105 is x = 210 and 211, full height, the highest in red.
+        Assert.Equal(Color.Red.ToArgb, img.GetPixel(210, 0).ToArgb)
+        Assert.Equal(Color.Red.ToArgb, img.GetPixel(211, 99).ToArgb)
         Assert.Equal(0, img.GetPixel(212, 99).A)
         Assert.Equal(0, img.GetPixel(209, 99).A)
         ' Level 10 has a seventh of the height.

@@ -31,9 +31,9 @@ Public Class FormsTests
                       DirectCast(d, frmHistogram).btnOK.PerformClick()
                   End Sub)
         f.Close()
-        ' Grey 100 has lightness 105, the bar at x = 105 * 512 / 257.
+        ' Grey 100 has lightness 105, the bar at x = 105 * 512 / 257, the highest, so red.
         Assert.Equal(512, shown.Width)
-        Assert.Equal(Color.Black.ToArgb, shown.GetPixel(210, shown.Height - 1).ToArgb)
+        Assert.Equal(Color.Red.ToArgb, shown.GetPixel(210, shown.Height - 1).ToArgb)
         Assert.Equal(0, shown.GetPixel(100, shown.Height - 1).A)
     End Sub
 
