@@ -264,7 +264,10 @@ Public Class Form1
              pt.Y, dst.Width, _
              dst.Height)
         End If
+        obj_g.Dispose()
+        Dim old_bmp As Image = PictureBox1.Image
         PictureBox1.Image = obj_bmp
+        If old_bmp IsNot Nothing Then old_bmp.Dispose()
 
     End Sub
 
@@ -394,7 +397,7 @@ Public Class Form1
         If bSlide_ShowProgress Then
             Dim pos As Integer = 0
             If (iSlide_Interval > 0) Then
-                pos = e.ClipRectangle.Width
+                pos = PictureBox1.Width
                 ' The progress line length is the box width scaled by the ticks elapsed. Width
                 ' 800, interval 30 and count 15 give 800 / 30 * 15 = 400 pixels. The interval
                 ' check avoids dividing by zero.
@@ -850,7 +853,7 @@ Public Class Form1
             Dim obj2 As System.Windows.Forms.Form = TryCast(obj, Form)
             Dim frm As Form1 = TryCast(obj2, Form1)
 
-            obj2 = DirectCast(rm.GetObject(c.Name), Form)
+            obj2 = TryCast(rm.GetObject(c.Name), Form)
             resources.ApplyResources(c, c.Name, culture)
             If TypeOf c Is ToolStrip Then myApplyItemResources(resources, DirectCast(c, ToolStrip).Items, culture)
         Next
