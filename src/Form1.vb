@@ -434,7 +434,7 @@ Public Class Form1
         SaveAsToolStripMenuItem.PerformClick()
     End Sub
     Private Sub SaveAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
-        If Not Viewer.HasPicture Then Exit Sub
+        If Not Viewer.HasPicture OrElse Viewer.Picture.Image Is Nothing Then Exit Sub
         SaveFileDialog1.Filter = _imgView.Filters
         If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Dim sFileName As String = SaveFileDialog1.FileName
@@ -460,7 +460,7 @@ Public Class Form1
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
-        If Not Viewer.HasPicture Then Exit Sub
+        If Not Viewer.HasPicture OrElse Viewer.Picture.Image Is Nothing Then Exit Sub
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             PrintDocument1.Print()
@@ -540,7 +540,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyToolStripMenuItem.Click
-        If Viewer.HasPicture Then My.Computer.Clipboard.SetImage(Viewer.Picture.Image)
+        If Viewer.HasPicture AndAlso Viewer.Picture.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Viewer.Picture.Image)
     End Sub
     Private Sub CutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CutToolStripMenuItem.Click
         If Viewer.HasPicture Then
@@ -556,7 +556,7 @@ Public Class Form1
     '   Image Menu
     ' -------------------------------------------------------------
     Private Sub InfoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InfoToolStripMenuItem.Click
-        If Viewer.HasPicture Then
+        If Viewer.HasPicture AndAlso Viewer.Picture.Image IsNot Nothing Then
             frmInfo.LoadFromPicture(Viewer.Picture)
             frmInfo.ShowDialog(Me)
         End If
@@ -575,7 +575,7 @@ Public Class Form1
     End Sub
 
     Private Sub ResizeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ResizeToolStripMenuItem.Click
-        If (Viewer.HasPicture) Then
+        If Viewer.HasPicture AndAlso Viewer.Picture.Image IsNot Nothing Then
             Dim oResizeDialog As New frmResize
             ' The dialog starts from the current pixel size.
             oResizeDialog.OldSize = Viewer.Picture.Image.Size
@@ -597,7 +597,7 @@ Public Class Form1
     End Sub
 
     Private Sub ShowHistogramToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowHistogramToolStripMenuItem.Click
-        If (Viewer.HasPicture) Then
+        If Viewer.HasPicture AndAlso Viewer.Picture.Image IsNot Nothing Then
             Dim histogram As New frmHistogram
             histogram.LoadImage(Viewer.Picture.Image)
             histogram.ShowDialog(Me)

@@ -62,6 +62,11 @@ Public Class BrowseTests
             Assert.StartsWith("[2/3] z.png", f.Text)
             Assert.Equal("", f.lblDimension.Text)
             Assert.NotEqual(Color.Blue.ToArgb, DirectCast(f.PictureBox1.Image, Bitmap).GetPixel(15, 10).ToArgb)
+            ' Info, the histogram, resize and copy have no image to work on, and do nothing.
+            Pictures.Press(f, Keys.I)
+            f.ShowHistogramToolStripMenuItem.PerformClick()
+            f.ResizeToolStripMenuItem.PerformClick()
+            f.CopyToolStripMenuItem.PerformClick()
             f.NextFileToolStripMenuItem.PerformClick()
             Assert.Equal("b.bmp", f.Viewer.Picture.FileInfo.Name)
         End Using
