@@ -110,7 +110,8 @@ Public Class myImage
         If H > 0 Then
             ratio = W / H
             For H = 1 To s.Height
-                W = H * ratio
+                ' Rounding drops the ratio's floating-point error, so 754x565 ends at 754:565.
+                W = Math.Round(H * ratio, 9)
                 Dim WInt As Integer = CInt(W)
                 If W - WInt = 0 Then
                     Exit For

@@ -40,6 +40,7 @@ Public Class InfoResizeTests
     Public Sub RatioIsTheSmallestWholePair()
         Assert.Equal("4:3", myImage.GetRatioString(New Size(800, 600)))
         Assert.Equal("16:9", myImage.GetRatioString(New Size(1920, 1080)))
+        Assert.Equal("754:565", myImage.GetRatioString(New Size(754, 565)))
         Assert.Equal(New Size(7, 0), myImage.GetRatio(New Size(7, 0)))
     End Sub
 
