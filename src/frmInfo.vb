@@ -55,8 +55,7 @@ Public Class frmInfo
 
         ' strangely enough, the thing that takes the longest is determining the number
         ' of colors.
-        Dim qew As Int32 = myImageActions.GetImageColors(pic.Image)
-        txColorNum.Text = qew
+        txColorNum.Text = myImageActions.GetImageColors(pic.Image)
         txPixelFmt.Text = pic.Info.PixelFormatOriginal.ToString
 
 
@@ -79,7 +78,7 @@ Public Class frmInfo
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As System.EventArgs) Handles txDir.TextChanged
+    Private Sub txDir_TextChanged(sender As Object, e As System.EventArgs) Handles txDir.TextChanged
 
     End Sub
 

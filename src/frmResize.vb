@@ -72,7 +72,7 @@ Public Class frmResize
 
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles rbPixels.CheckedChanged, rbPercent.CheckedChanged
+    Private Sub rbUnit_CheckedChanged(sender As Object, e As EventArgs) Handles rbPixels.CheckedChanged, rbPercent.CheckedChanged
         Me.Update_Values()
     End Sub
 
