@@ -56,10 +56,6 @@ Public Class Form1
 
     Private Sub _imgView_ImageChanged(sender As Object, e As EventArgs) Handles _imgView.ImageChanged
         If Viewer.HasPicture Then
-            Dim bmp As Image = Nothing
-            If Viewer.HasPicture Then
-                bmp = Viewer.Picture.Image
-            End If
             ' The window is resized first so the picture box has its new size before the image is
             ' rendered for it. The explicit render still covers the case where the size did not
             ' change and SizeChanged did not fire.
@@ -120,7 +116,6 @@ Public Class Form1
             Dim mypict As myImage = Viewer.Picture
             If (Not (mypict.Image Is Nothing)) Then
 
-                Dim computer_screen As Screen = My.Computer.Screen
                 Dim my_screen As Screen = Screen.FromPoint(Me.Location)
                 Dim screen_size As Size = my_screen.WorkingArea.Size
                 Dim screen_location As Point = my_screen.WorkingArea.Location
@@ -505,16 +500,12 @@ Public Class Form1
     Private Sub RedoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RedoToolStripMenuItem.Click
     End Sub
     Private Sub PasteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteToolStripMenuItem.Click
-        Dim sFileName As String
         ' A clipboard image becomes a new picture with no file behind it.
         If My.Computer.Clipboard.ContainsImage Then
             Dim img As Image = My.Computer.Clipboard.GetImage
             If Not img Is Nothing Then
                 Dim pImage As New myImage
                 pImage.SetImage(img)
-                sFileName = My.Computer.FileSystem.SpecialDirectories.MyPictures
-                sFileName = sFileName + "\Clipboard.png"
-                Dim iFile As New System.IO.FileInfo(sFileName)
                 Viewer.Picture = pImage
             End If
 
@@ -844,16 +835,6 @@ Public Class Form1
 
             Dim resources As System.ComponentModel.ComponentResourceManager = _
                 New System.ComponentModel.ComponentResourceManager(GetType(Form1))
-            Dim rm As System.Resources.ResourceManager = _
-                My.Resources.ResourceManager
-            Dim rs As System.Resources.ResourceSet = _
-                resources.GetResourceSet(culture, True, True)
-
-            Dim obj As Object = rs.GetObject(c.Name)
-            Dim obj2 As System.Windows.Forms.Form = TryCast(obj, Form)
-            Dim frm As Form1 = TryCast(obj2, Form1)
-
-            obj2 = TryCast(rm.GetObject(c.Name), Form)
             resources.ApplyResources(c, c.Name, culture)
             If TypeOf c Is ToolStrip Then myApplyItemResources(resources, DirectCast(c, ToolStrip).Items, culture)
         Next
