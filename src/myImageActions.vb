@@ -121,7 +121,7 @@ Public Class myImageActions
     End Function
 
     Public Shared Function GetHistogram(ByVal image As Bitmap) As Integer()
-        Dim ColorsCount As Integer = 1, I As Integer, J As Integer
+        Dim I As Integer, J As Integer
         Dim Histogram((2 ^ 24)) As Integer
         Dim Area As New Rectangle(New Point(0, 0), image.Size)
 
@@ -146,7 +146,7 @@ Public Class myImageActions
     End Function
 
     Public Shared Function GetHistogramBW(ByVal image As Bitmap) As Integer()
-        Dim ColorsCount As Integer = 1, I As Integer, J As Integer
+        Dim J As Integer
         Dim Histogram((2 ^ 8)) As Integer
         Dim Area As New Rectangle(New Point(0, 0), image.Size)
 

@@ -16,7 +16,7 @@ Public Class myImageConvert
         Gfx.Flush()
         Gfx.Dispose()
 
-        Dim Row As Integer, Col As Integer, Area As New Rectangle(New Point(0, 0), I.Size)
+        Dim Col As Integer, Area As New Rectangle(New Point(0, 0), I.Size)
         Dim imgDATA As Imaging.BitmapData = tmp.LockBits(Area, Imaging.ImageLockMode.[ReadWrite], Imaging.PixelFormat.Format32bppArgb)
         Dim Bytes As Integer = imgDATA.Width * imgDATA.Height * 4
         Dim pixels1D(Bytes) As Byte
@@ -61,7 +61,7 @@ Public Class myImageConvert
         Gfx.Flush()
         Gfx.Dispose()
 
-        Dim Row As Integer, Col As Integer, Area As New Rectangle(New Point(0, 0), I.Size)
+        Dim Col As Integer, Area As New Rectangle(New Point(0, 0), I.Size)
         Dim imgDATA As Imaging.BitmapData = tmp.LockBits(Area, Imaging.ImageLockMode.[ReadWrite], Imaging.PixelFormat.Format32bppArgb)
         Dim Bytes As Integer = imgDATA.Width * imgDATA.Height * 4
         Dim pixels1D(Bytes) As Byte

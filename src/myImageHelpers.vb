@@ -25,7 +25,6 @@ Public Class myImageHelpers
                 Dim current As Double = 0
                 Dim prevX As Single = 0
                 Dim R As Single = s.Height / Math.Max(MaxCount, 1)
-                Dim L As Single = Width * histogram.Length
                 For H As Integer = 0 To histogram.Length - 1
                     ' Bars grow upward from the bottom edge, so each top is s.Height minus the
                     ' scaled count.
