@@ -38,19 +38,6 @@ Public Class myImageHelpers
                     End If
                     current += Width
                 Next
-                current = 0
-                For H As Integer = 0 To histogram.Length - 1
-                    Dim actualCount As Single = histogram(H) * R
-                    prevX = current
-
-
-                    If actualCount = MaxCount * R Then
-                        G.FillRectangle(Brushes.Red, prevX, s.Height - actualCount, InWidth, s.Height)
-                    Else
-                        G.FillRectangle(Brushes.Black, prevX, s.Height - actualCount, InWidth, s.Height)
-                    End If
-                    current += Width
-                Next
                 G.Dispose()
             End If
         End If
