@@ -31,13 +31,27 @@ Namespace My
         End Sub
 
         Public Function ContainsImage() As Boolean
-            Return Windows.Forms.Clipboard.ContainsData(PngFormat)
+            Return GetPng() IsNot Nothing
         End Function
 
         Public Function GetImage() As Image
-            Dim data As Byte() = TryCast(Windows.Forms.Clipboard.GetData(PngFormat), Byte())
+            Dim data As Byte() = GetPng()
             If data Is Nothing Then Return Nothing
             Return New Bitmap(New System.IO.MemoryStream(data))
+        End Function
+
+        ' Mono reads every format that it knows of from the program that holds the clipboard, and
+        ' deserializes this one. A program that answers every format asked of it (xclip) gives its
+        ' own bytes here, which are not the program's picture: they count as no image, and the
+        ' format is no longer deserialized, as before the first SetImage, so that the text and file
+        ' list can be read. SetImage makes it deserialized again.
+        Private Function GetPng() As Byte()
+            Try
+                Return TryCast(Windows.Forms.Clipboard.GetData(PngFormat), Byte())
+            Catch ex As Runtime.Serialization.SerializationException
+                GetType(DataFormats.Format).GetField("is_serializable", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(DataFormats.GetFormat(PngFormat), False)
+                Return Nothing
+            End Try
         End Function
 
         Public Function ContainsFileDropList() As Boolean
